@@ -1,0 +1,6 @@
+Public Class OnGo
+
+    Private Sub OnGo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ListBox1.Items.AddRange(engraaf.naame.ToArray())
+    End Sub
+End Class
