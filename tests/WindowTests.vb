@@ -24,7 +24,7 @@ Public Class WindowTests
         Dim window = ""
         Do While window = "" AndAlso DateTime.Now < deadline
             Thread.Sleep(250)
-            window = Xdo("search --name ^" + name + "$").Split(ControlChars.Lf)(0)
+            window = Xdo("search --onlyvisible --name ^" + name + "$").Split(ControlChars.Lf)(0)
         Loop
         Assert.NotEqual("", window)
         Xdo("windowfocus --sync " + window)
