@@ -16,15 +16,20 @@ Public Class LoginForm1
         ' padding and uppercasing leaves an 86-character key.
         prekey = prekey.Replace("=", "")
         prekey = prekey.ToUpper
-        Dim permisionKeyCont = System.Text.Encoding.UTF32.GetString(Crypto.Decrypt(File.ReadAllBytes(TextBox1.Text), prekey))
-        enckey = permisionKeyCont
+        Try
+            Dim permisionKeyCont = System.Text.Encoding.UTF32.GetString(Crypto.Decrypt(File.ReadAllBytes(TextBox1.Text), prekey))
+            enckey = permisionKeyCont
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
         ' The output folder is the archive path cut at its first dot, e.g. C:\in\pack.graaf gives
         ' C:\in\pack.
         If Not Directory.Exists(My.Application.CommandLineArgs(0).Split(".")(0)) Then
             Directory.CreateDirectory(My.Application.CommandLineArgs(0).Split(".")(0))
         End If
         ' The archive is unpacked off the UI thread, and completion opens Explorer or the OnGo
-        ' window.
+        ' window, or shows the error.
         decry.RunWorkerAsync()
     End Sub
 
@@ -35,8 +40,7 @@ Public Class LoginForm1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         OpenFileDialog1.Filter = "Permision Files|*.permission"
         OpenFileDialog1.Multiselect = False
-        OpenFileDialog1.ShowDialog()
-        TextBox1.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then TextBox1.Text = OpenFileDialog1.FileName
     End Sub
 
     Private Sub OpenFileDialog1_FileOk(sender As Object, e As CancelEventArgs) Handles OpenFileDialog1.FileOk
@@ -95,7 +99,9 @@ Public Class LoginForm1
     End Function
 
     Private Sub decry_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles decry.RunWorkerCompleted
-        If CheckBox1.Checked Then
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Critical)
+        ElseIf CheckBox1.Checked Then
             OnGo.TextBox1.Text = My.Application.CommandLineArgs(0)
             OnGo.Show()
             Me.Close()

@@ -89,6 +89,37 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Sub CancellingSelectKeepsThePermissionFileFound()
+        Dim window = Start(folder)
+        Xdo("key Tab Tab Tab Tab Tab space")
+        Focus("Open")
+        Xdo("key Escape")
+        Thread.Sleep(1000)
+        Xdo("mousemove --window " + window + " 250 80 click 1")
+        TypeLogin()
+        AssertUnpacked()
+    End Sub
+
+    ' OK with no user name and password, then with a truncated archive: each failure is shown in a
+    ' message box (its button is named OK, GRAAF's &OK) and the window stays, opening nothing.
+    <Fact>
+    Sub FailuresAreShownAndTheWindowStays()
+        Dim window = Start(folder)
+        Dim archive = File.ReadAllBytes(folder + "/pack.graaf")
+        File.WriteAllBytes(folder + "/pack.graaf", archive.Take(archive.Length - 1).ToArray())
+        Xdo("key Return")
+        Focus("OK")
+        Xdo("key Return")
+        Focus("GRAAF")
+        Xdo("mousemove --window " + window + " 250 80 click 1")
+        TypeLogin()
+        Focus("OK")
+        Xdo("key Return")
+        Assert.False(program.HasExited)
+        Assert.Empty(Directory.GetFileSystemEntries(output))
+    End Sub
+
+    <Fact>
     Sub CancelEndsTheProgramAndUnpacksNothing()
         Start(folder)
         Xdo("key Escape")
