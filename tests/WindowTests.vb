@@ -75,13 +75,15 @@ Public Class WindowTests
         Assert.False(File.Exists(output + "/a.txt"))
     End Sub
 
-    <Fact>
-    Sub SelectTakesAPermissionFileFromAnotherFolder()
-        Dim window = Start(folder + "/keys")
+    ' Starts Graaf with the permission file in permissionFolder, opens Select, gives the file
+    ' dialog its xdotool commands, then unlocks.
+    Private Sub UnlockThroughSelect(permissionFolder As String, ParamArray dialogCommands As String())
+        Dim window = Start(permissionFolder)
         Xdo("key Tab Tab Tab Tab Tab space")
         Focus("Open")
-        Xdo("type " + folder + "/keys/pack.permission")
-        Xdo("key Return")
+        For Each dialogCommand In dialogCommands
+            Xdo(dialogCommand)
+        Next
         Thread.Sleep(1000)
         Xdo("mousemove --window " + window + " 250 80 click 1")
         TypeLogin()
@@ -89,15 +91,13 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Sub SelectTakesAPermissionFileFromAnotherFolder()
+        UnlockThroughSelect(folder + "/keys", "type " + folder + "/keys/pack.permission", "key Return")
+    End Sub
+
+    <Fact>
     Sub CancellingSelectKeepsThePermissionFileFound()
-        Dim window = Start(folder)
-        Xdo("key Tab Tab Tab Tab Tab space")
-        Focus("Open")
-        Xdo("key Escape")
-        Thread.Sleep(1000)
-        Xdo("mousemove --window " + window + " 250 80 click 1")
-        TypeLogin()
-        AssertUnpacked()
+        UnlockThroughSelect(folder, "key Escape")
     End Sub
 
     ' OK with no user name and password, then with a truncated archive: each failure is shown in a
