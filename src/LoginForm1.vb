@@ -9,16 +9,15 @@ Public Class LoginForm1
         Dim hash As SHA512Managed = New SHA512Managed
         ' The key source is "user;password" encoded as big-endian UTF-16, so changing the
         ' separator or encoding changes the key for every permission file.
-        Dim formatedCredentail = UsernameTextBox.Text + ";" + PasswordTextBox.Text
-        hash.ComputeHash(System.Text.Encoding.BigEndianUnicode.GetBytes(formatedCredentail))
+        Dim credentials = UsernameTextBox.Text + ";" + PasswordTextBox.Text
+        hash.ComputeHash(System.Text.Encoding.BigEndianUnicode.GetBytes(credentials))
         Dim prekey As String = Convert.ToBase64String(hash.Hash)
         ' SHA-512 gives 64 bytes, which is 88 Base64 characters ending in "=="; stripping the
         ' padding and uppercasing leaves an 86-character key.
         prekey = prekey.Replace("=", "")
         prekey = prekey.ToUpper
         Try
-            Dim permisionKeyCont = System.Text.Encoding.UTF32.GetString(Crypto.Decrypt(File.ReadAllBytes(TextBox1.Text), prekey))
-            enckey = permisionKeyCont
+            enckey = System.Text.Encoding.UTF32.GetString(Crypto.Decrypt(File.ReadAllBytes(TextBox1.Text), prekey))
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Exit Sub
@@ -50,37 +49,37 @@ Public Class LoginForm1
     Private Sub decry_DoWork(sender As Object, e As DoWorkEventArgs) Handles decry.DoWork
         engraaf.degraaf(My.Application.CommandLineArgs(0), enckey)
 
-        Dim naem = My.Application.CommandLineArgs(0).Split(".")(0)
+        Dim outputFolder = My.Application.CommandLineArgs(0).Split(".")(0)
 
-        ' naame is indexed by the count of non-empty entries, not by ai, so empty entries are
-        ' skipped and take no name.
-        Dim walk As Integer = 0
+        ' names is indexed by the count of non-empty entries, not by entryIndex, so empty entries
+        ' are skipped and take no name.
+        Dim nameIndex As Integer = 0
 
         If Not CheckBox1.Checked Then
-            For ai = 0 To engraaf.fills.Count - 1
-                If engraaf.fills(ai).Length > 0 Then
+            For entryIndex = 0 To engraaf.contents.Count - 1
+                If engraaf.contents(entryIndex).Length > 0 Then
                     Try
-                        Dim target = ResolveEntryPath(naem, engraaf.naame(walk))
+                        Dim target = ResolveEntryPath(outputFolder, engraaf.names(nameIndex))
                         If Directory.Exists(Directory.GetParent(target).ToString) Then
-                            Dim fss = File.Create(target)
-                            fss.Write(engraaf.fills(ai), 0, engraaf.fills(ai).Length)
-                            fss.Close()
+                            Dim entryFile = File.Create(target)
+                            entryFile.Write(engraaf.contents(entryIndex), 0, engraaf.contents(entryIndex).Length)
+                            entryFile.Close()
                         Else
                             Directory.CreateDirectory(Directory.GetParent(target).ToString)
-                            Dim fss = File.Create(target)
-                            fss.Write(engraaf.fills(ai), 0, engraaf.fills(ai).Length)
-                            fss.Close()
+                            Dim entryFile = File.Create(target)
+                            entryFile.Write(engraaf.contents(entryIndex), 0, engraaf.contents(entryIndex).Length)
+                            entryFile.Close()
                         End If
                     Catch ex As Exception
                         ' Any failure, including an entry outside the folder, stores the content
-                        ' as UnnamedFile[ai].txt in the base folder.
-                        Dim fss = File.Create(naem + "\" + "UnnamedFile[" + ai.ToString() + "].txt")
-                        fss.Write(engraaf.fills(ai), 0, engraaf.fills(ai).Length)
-                        fss.Close()
+                        ' as UnnamedFile[entryIndex].txt in the base folder.
+                        Dim entryFile = File.Create(outputFolder + "\UnnamedFile[" + entryIndex.ToString() + "].txt")
+                        entryFile.Write(engraaf.contents(entryIndex), 0, engraaf.contents(entryIndex).Length)
+                        entryFile.Close()
                     End Try
                 End If
-                If engraaf.fills(ai).Length > 0 Then
-                    walk = walk + 1
+                If engraaf.contents(entryIndex).Length > 0 Then
+                    nameIndex = nameIndex + 1
                 End If
             Next
         End If
@@ -112,12 +111,11 @@ Public Class LoginForm1
     End Sub
 
     Private Sub LoginForm1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim axe = Directory.GetFiles(Directory.GetParent(My.Application.CommandLineArgs(0)).ToString)
-        For Each af In axe
+        For Each filePath In Directory.GetFiles(Directory.GetParent(My.Application.CommandLineArgs(0)).ToString)
             ' Any extension containing "permission" matches, and when several match, the last one
             ' listed wins.
-            If Path.GetExtension(af).Contains("permission") Then
-                TextBox1.Text = af
+            If Path.GetExtension(filePath).Contains("permission") Then
+                TextBox1.Text = filePath
             End If
         Next
     End Sub
