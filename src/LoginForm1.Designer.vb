@@ -37,12 +37,12 @@ Partial Class LoginForm1
         Me.PasswordTextBox = New System.Windows.Forms.TextBox()
         Me.OK = New System.Windows.Forms.Button()
         Me.Cancel = New System.Windows.Forms.Button()
-        Me.TextBox1 = New System.Windows.Forms.TextBox()
-        Me.Label1 = New System.Windows.Forms.Label()
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
-        Me.decry = New System.ComponentModel.BackgroundWorker()
-        Me.CheckBox1 = New System.Windows.Forms.CheckBox()
+        Me.PermissionFileTextBox = New System.Windows.Forms.TextBox()
+        Me.PermissionFileLabel = New System.Windows.Forms.Label()
+        Me.SelectButton = New System.Windows.Forms.Button()
+        Me.PermissionFileDialog = New System.Windows.Forms.OpenFileDialog()
+        Me.UnpackWorker = New System.ComponentModel.BackgroundWorker()
+        Me.OnGoModeCheckBox = New System.Windows.Forms.CheckBox()
         CType(Me.LogoPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -107,45 +107,45 @@ Partial Class LoginForm1
         Me.Cancel.TabIndex = 5
         Me.Cancel.Text = "&Cancel"
         '
-        'TextBox1
+        'PermissionFileTextBox
         '
-        Me.TextBox1.Location = New System.Drawing.Point(172, 28)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(219, 20)
-        Me.TextBox1.TabIndex = 6
+        Me.PermissionFileTextBox.Location = New System.Drawing.Point(172, 28)
+        Me.PermissionFileTextBox.Name = "PermissionFileTextBox"
+        Me.PermissionFileTextBox.Size = New System.Drawing.Size(219, 20)
+        Me.PermissionFileTextBox.TabIndex = 6
         '
-        'Label1
+        'PermissionFileLabel
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Location = New System.Drawing.Point(171, 9)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(71, 13)
-        Me.Label1.TabIndex = 7
-        Me.Label1.Text = "Permision File"
+        Me.PermissionFileLabel.AutoSize = True
+        Me.PermissionFileLabel.Location = New System.Drawing.Point(171, 9)
+        Me.PermissionFileLabel.Name = "PermissionFileLabel"
+        Me.PermissionFileLabel.Size = New System.Drawing.Size(71, 13)
+        Me.PermissionFileLabel.TabIndex = 7
+        Me.PermissionFileLabel.Text = "Permision File"
         '
-        'Button1
+        'SelectButton
         '
-        Me.Button1.Location = New System.Drawing.Point(344, 9)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(48, 19)
-        Me.Button1.TabIndex = 8
-        Me.Button1.Text = "Select"
-        Me.Button1.TextAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.SelectButton.Location = New System.Drawing.Point(344, 9)
+        Me.SelectButton.Name = "SelectButton"
+        Me.SelectButton.Size = New System.Drawing.Size(48, 19)
+        Me.SelectButton.TabIndex = 8
+        Me.SelectButton.Text = "Select"
+        Me.SelectButton.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.SelectButton.UseVisualStyleBackColor = True
         '
-        'OpenFileDialog1
+        'PermissionFileDialog
         '
-        Me.OpenFileDialog1.FileName = "OpenFileDialog1"
+        Me.PermissionFileDialog.FileName = "OpenFileDialog1"
         '
-        'CheckBox1
+        'OnGoModeCheckBox
         '
-        Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Location = New System.Drawing.Point(310, 94)
-        Me.CheckBox1.Name = "CheckBox1"
-        Me.CheckBox1.Size = New System.Drawing.Size(84, 17)
-        Me.CheckBox1.TabIndex = 9
-        Me.CheckBox1.Text = "OnGo Mode"
-        Me.CheckBox1.UseVisualStyleBackColor = True
+        Me.OnGoModeCheckBox.AutoSize = True
+        Me.OnGoModeCheckBox.Location = New System.Drawing.Point(310, 94)
+        Me.OnGoModeCheckBox.Name = "OnGoModeCheckBox"
+        Me.OnGoModeCheckBox.Size = New System.Drawing.Size(84, 17)
+        Me.OnGoModeCheckBox.TabIndex = 9
+        Me.OnGoModeCheckBox.Text = "OnGo Mode"
+        Me.OnGoModeCheckBox.UseVisualStyleBackColor = True
         '
         'LoginForm1
         '
@@ -154,10 +154,10 @@ Partial Class LoginForm1
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.Cancel
         Me.ClientSize = New System.Drawing.Size(401, 172)
-        Me.Controls.Add(Me.CheckBox1)
-        Me.Controls.Add(Me.Button1)
-        Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.OnGoModeCheckBox)
+        Me.Controls.Add(Me.SelectButton)
+        Me.Controls.Add(Me.PermissionFileLabel)
+        Me.Controls.Add(Me.PermissionFileTextBox)
         Me.Controls.Add(Me.Cancel)
         Me.Controls.Add(Me.OK)
         Me.Controls.Add(Me.PasswordTextBox)
@@ -178,11 +178,11 @@ Partial Class LoginForm1
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents decry As System.ComponentModel.BackgroundWorker
-    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents PermissionFileTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PermissionFileLabel As System.Windows.Forms.Label
+    Friend WithEvents SelectButton As System.Windows.Forms.Button
+    Friend WithEvents PermissionFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents UnpackWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents OnGoModeCheckBox As System.Windows.Forms.CheckBox
 
 End Class

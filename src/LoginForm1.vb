@@ -17,7 +17,7 @@ Public Class LoginForm1
         prekey = prekey.Replace("=", "")
         prekey = prekey.ToUpper
         Try
-            enckey = System.Text.Encoding.UTF32.GetString(Crypto.Decrypt(File.ReadAllBytes(TextBox1.Text), prekey))
+            enckey = System.Text.Encoding.UTF32.GetString(Crypto.Decrypt(File.ReadAllBytes(PermissionFileTextBox.Text), prekey))
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Exit Sub
@@ -29,24 +29,24 @@ Public Class LoginForm1
         End If
         ' The archive is unpacked off the UI thread, and completion opens Explorer or the OnGo
         ' window, or shows the error.
-        decry.RunWorkerAsync()
+        UnpackWorker.RunWorkerAsync()
     End Sub
 
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
         Me.Close()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        OpenFileDialog1.Filter = "Permision Files|*.permission"
-        OpenFileDialog1.Multiselect = False
-        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then TextBox1.Text = OpenFileDialog1.FileName
+    Private Sub SelectButton_Click(sender As Object, e As EventArgs) Handles SelectButton.Click
+        PermissionFileDialog.Filter = "Permision Files|*.permission"
+        PermissionFileDialog.Multiselect = False
+        If PermissionFileDialog.ShowDialog() = DialogResult.OK Then PermissionFileTextBox.Text = PermissionFileDialog.FileName
     End Sub
 
-    Private Sub OpenFileDialog1_FileOk(sender As Object, e As CancelEventArgs) Handles OpenFileDialog1.FileOk
+    Private Sub PermissionFileDialog_FileOk(sender As Object, e As CancelEventArgs) Handles PermissionFileDialog.FileOk
 
     End Sub
 
-    Private Sub decry_DoWork(sender As Object, e As DoWorkEventArgs) Handles decry.DoWork
+    Private Sub UnpackWorker_DoWork(sender As Object, e As DoWorkEventArgs) Handles UnpackWorker.DoWork
         engraaf.degraaf(My.Application.CommandLineArgs(0), enckey)
 
         Dim outputFolder = My.Application.CommandLineArgs(0).Split(".")(0)
@@ -55,7 +55,7 @@ Public Class LoginForm1
         ' are skipped and take no name.
         Dim nameIndex As Integer = 0
 
-        If Not CheckBox1.Checked Then
+        If Not OnGoModeCheckBox.Checked Then
             For entryIndex = 0 To engraaf.contents.Count - 1
                 If engraaf.contents(entryIndex).Length > 0 Then
                     Try
@@ -97,11 +97,11 @@ Public Class LoginForm1
         Return target
     End Function
 
-    Private Sub decry_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles decry.RunWorkerCompleted
+    Private Sub UnpackWorker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles UnpackWorker.RunWorkerCompleted
         If e.Error IsNot Nothing Then
             MsgBox(e.Error.Message, MsgBoxStyle.Critical)
-        ElseIf CheckBox1.Checked Then
-            OnGo.TextBox1.Text = My.Application.CommandLineArgs(0)
+        ElseIf OnGoModeCheckBox.Checked Then
+            OnGo.ArchiveTextBox.Text = My.Application.CommandLineArgs(0)
             OnGo.Show()
             Me.Close()
         Else
@@ -115,7 +115,7 @@ Public Class LoginForm1
             ' Any extension containing "permission" matches, and when several match, the last one
             ' listed wins.
             If Path.GetExtension(filePath).Contains("permission") Then
-                TextBox1.Text = filePath
+                PermissionFileTextBox.Text = filePath
             End If
         Next
     End Sub

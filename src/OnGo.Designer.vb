@@ -19,38 +19,38 @@ Partial Class OnGo
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.TextBox1 = New System.Windows.Forms.TextBox()
-        Me.ListBox1 = New System.Windows.Forms.ListBox()
+        Me.ArchiveTextBox = New System.Windows.Forms.TextBox()
+        Me.EntriesListBox = New System.Windows.Forms.ListBox()
         Me.SuspendLayout()
         '
-        'TextBox1
+        'ArchiveTextBox
         '
-        Me.TextBox1.Location = New System.Drawing.Point(12, 12)
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(360, 20)
-        Me.TextBox1.TabIndex = 0
+        Me.ArchiveTextBox.Location = New System.Drawing.Point(12, 12)
+        Me.ArchiveTextBox.Name = "ArchiveTextBox"
+        Me.ArchiveTextBox.Size = New System.Drawing.Size(360, 20)
+        Me.ArchiveTextBox.TabIndex = 0
         '
-        'ListBox1
+        'EntriesListBox
         '
-        Me.ListBox1.Location = New System.Drawing.Point(12, 38)
-        Me.ListBox1.Name = "ListBox1"
-        Me.ListBox1.Size = New System.Drawing.Size(360, 212)
-        Me.ListBox1.TabIndex = 1
+        Me.EntriesListBox.Location = New System.Drawing.Point(12, 38)
+        Me.EntriesListBox.Name = "EntriesListBox"
+        Me.EntriesListBox.Size = New System.Drawing.Size(360, 212)
+        Me.EntriesListBox.TabIndex = 1
         '
         'OnGo
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(384, 262)
-        Me.Controls.Add(Me.ListBox1)
-        Me.Controls.Add(Me.TextBox1)
+        Me.Controls.Add(Me.EntriesListBox)
+        Me.Controls.Add(Me.ArchiveTextBox)
         Me.Name = "OnGo"
         Me.Text = "OnGo"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
+    Friend WithEvents ArchiveTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents EntriesListBox As System.Windows.Forms.ListBox
 
 End Class

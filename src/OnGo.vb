@@ -1,6 +1,6 @@
 Public Class OnGo
 
     Private Sub OnGo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ListBox1.Items.AddRange(engraaf.names.ToArray())
+        EntriesListBox.Items.AddRange(engraaf.names.ToArray())
     End Sub
 End Class
