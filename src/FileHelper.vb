@@ -1,5 +1,3 @@
-Imports System
-Imports System.Collections.Generic
 Imports System.IO
 
 Public Class FileHelper
@@ -10,12 +8,12 @@ Public Class FileHelper
     ''' </summary>
     ''' <param name="initial">This is the directory (such as C:\MyDir) where you want to get all files of, and sub-folders files.</param>
 
-    Public Shared Function GetFilesRecursive(initial As [String]) As List(Of [String])
+    Public Shared Function GetFilesRecursive(initial As String) As List(Of String)
         ' This list stores the results.
-        Dim result As New List(Of [String])()
+        Dim result As New List(Of String)()
 
         ' This stack stores the directories to process.
-        Dim stack As New Stack(Of [String])()
+        Dim stack As New Stack(Of String)()
 
         ' Add the initial directory
         stack.Push(initial)
@@ -23,7 +21,7 @@ Public Class FileHelper
         ' Continue processing for each stacked directory
         Do While (stack.Count > 0)
             ' Get top directory string
-            Dim dir As [String] = stack.Pop()
+            Dim dir As String = stack.Pop()
             ' A directory that cannot be listed is skipped along with all its subfolders, so the
             ' result may be partial and no error is raised.
             Try
