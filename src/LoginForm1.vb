@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.ComponentModel
 Imports System.Security.Cryptography
 Public Class LoginForm1
-    Dim enckey As String = ""
+    Dim archiveKey As String = ""
 
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
 
@@ -11,13 +11,13 @@ Public Class LoginForm1
         ' separator or encoding changes the key for every permission file.
         Dim credentials = UsernameTextBox.Text + ";" + PasswordTextBox.Text
         hash.ComputeHash(System.Text.Encoding.BigEndianUnicode.GetBytes(credentials))
-        Dim prekey As String = Convert.ToBase64String(hash.Hash)
+        Dim permissionKey As String = Convert.ToBase64String(hash.Hash)
         ' SHA-512 gives 64 bytes, which is 88 Base64 characters ending in "=="; stripping the
         ' padding and uppercasing leaves an 86-character key.
-        prekey = prekey.Replace("=", "")
-        prekey = prekey.ToUpper
+        permissionKey = permissionKey.Replace("=", "")
+        permissionKey = permissionKey.ToUpper
         Try
-            enckey = System.Text.Encoding.UTF32.GetString(Crypto.Decrypt(File.ReadAllBytes(PermissionFileTextBox.Text), prekey))
+            archiveKey = System.Text.Encoding.UTF32.GetString(Crypto.Decrypt(File.ReadAllBytes(PermissionFileTextBox.Text), permissionKey))
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Exit Sub
@@ -47,7 +47,7 @@ Public Class LoginForm1
     End Sub
 
     Private Sub UnpackWorker_DoWork(sender As Object, e As DoWorkEventArgs) Handles UnpackWorker.DoWork
-        engraaf.degraaf(My.Application.CommandLineArgs(0), enckey)
+        engraaf.degraaf(My.Application.CommandLineArgs(0), archiveKey)
 
         Dim outputFolder = My.Application.CommandLineArgs(0).Split(".")(0)
 
