@@ -17,8 +17,8 @@ Module TestArchive
     Sub Write(folder As String, permissionFolder As String, ParamArray entries As String())
         Directory.CreateDirectory(permissionFolder)
         Using hash = SHA512.Create()
-            Dim prekey = Convert.ToBase64String(hash.ComputeHash(Text.Encoding.BigEndianUnicode.GetBytes(User + ";" + Password)))
-            File.WriteAllBytes(permissionFolder + "/pack.permission", Encrypt(Text.Encoding.UTF32.GetBytes(ArchiveKey), prekey.Replace("=", "").ToUpper()))
+            Dim permissionKey = Convert.ToBase64String(hash.ComputeHash(Text.Encoding.BigEndianUnicode.GetBytes(User + ";" + Password)))
+            File.WriteAllBytes(permissionFolder + "/pack.permission", Encrypt(Text.Encoding.UTF32.GetBytes(ArchiveKey), permissionKey.Replace("=", "").ToUpper()))
         End Using
         Dim content As New MemoryStream()
         Using writer As New BinaryWriter(content)
